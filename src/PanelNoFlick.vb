@@ -8,7 +8,7 @@ Public Class PanelNoFlick
     Public Sub New()
         MyBase.New()
         DoubleBuffered = True
-        SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer, True)
+        SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint, True)
         Me.UpdateStyles()
     End Sub
 End Class

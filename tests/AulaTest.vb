@@ -47,10 +47,7 @@ Public Class AulaTest
     Public Sub ProvaSuperata_VideoPoiPergamenaEViaDelRitorno()
         Esegui(Sub()
                    provesuperate = 3
-                   Dim f = Forms.FrmConfronto
-                   f.Show()
-                   Attendi(400)
-                   f.BtnVia.PerformClick()
+                   Dim f = Via(Forms.FrmConfronto)
                    ImpostaCampo(f, "punti", 9)
                    Dim maggiore As Integer = Campo(f, "numeromaggiore")
                    Clicca({f.LblPrimoNumero, f.LblSecondoNumero, f.LblTerzoNumero}.First(Function(l) l.Text = maggiore.ToString()))
@@ -73,10 +70,7 @@ Public Class AulaTest
     <Fact>
     Public Sub TornaInAula_LaProvaTieneIPunti_LAulaLaFinestra()
         Esegui(Sub()
-                   Dim f = Forms.FrmNumeri
-                   f.Show()
-                   Attendi(400)
-                   f.BtnVia.PerformClick()
+                   Dim f = Via(Forms.FrmNumeri)
                    Cifre(f)(Campo(f, "numeroestratto")).PerformClick()
                    Attendi(1700)
                    f.WindowState = FormWindowState.Normal

@@ -1,12 +1,4 @@
 Public Class ConfrontoTest
-    Private Shared Function Apri() As FrmConfronto
-        Dim f = Forms.FrmConfronto
-        f.Show()
-        Attendi(400)
-        f.BtnVia.PerformClick()
-        Return f
-    End Function
-
     Private Shared Function Etichette(f As FrmConfronto) As Label()
         Return {f.LblPrimoNumero, f.LblSecondoNumero, f.LblTerzoNumero}
     End Function
@@ -49,7 +41,7 @@ Public Class ConfrontoTest
     <Fact>
     Public Sub MaggioreMinore_PoiSegni_PoiConfrontiDaCompletare_DieciPuntiSuperanoLaProva()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmConfronto)
                    Assert.Equal("CLICCA SUL NUMERO MAGGIORE", f.LblInfo.Text)
                    RispondiGiusto(f)
                    Assert.Equal("PUNTI: 1", f.LblPunti.Text)
@@ -79,7 +71,7 @@ Public Class ConfrontoTest
     <Fact>
     Public Sub MaggioreEMinore_SiAlternano_UnErroreNonDaPunti()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmConfronto)
                    Dim minore As Integer = Campo(f, "numerominore")
                    Clicca(Etichette(f).First(Function(l) l.Text = minore.ToString()))
                    Assert.Equal("NO!", f.LblPrimoNumero.Text)
@@ -96,7 +88,7 @@ Public Class ConfrontoTest
     <Fact>
     Public Sub Segni_MaggioreMinoreUguale()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmConfronto)
                    ImpostaCampo(f, "punti", 3)
                    f.NuovoOggetto()
                    Dim casi = {(5, 3, f.BtnNumero2, ">"), (3, 5, f.BtnNumero7, "<"), (4, 4, f.BtnNumero4, "=")}
@@ -121,15 +113,14 @@ Public Class ConfrontoTest
     <Fact>
     Public Sub ConfrontoDaCompletare_OgniSegnoAccettaSoloLeCifreGiuste()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmConfronto)
                    ' As in a game, a round of signs comes first and shows the buttons.
                    ImpostaCampo(f, "punti", 3)
                    f.NuovoOggetto()
-                   ImpostaCampo(f, "punti", 7)
                    ' sottotipo 1 is ">", 3 is "<", 5 is "=": a wrong digit, then a right one.
                    Dim casi = {(1, 5, 7, 3), (3, 5, 2, 8), (5, 5, 6, 5)}
-                   Dim punti As Integer = 7
                    For Each caso In casi
+                       ImpostaCampo(f, "punti", 7)
                        For Each cifra In {caso.Item3, caso.Item4}
                            f.NuovoOggetto()
                            ImpostaCampo(f, "sottotipo", caso.Item1)
@@ -137,8 +128,7 @@ Public Class ConfrontoTest
                            Cifre(f)(cifra).PerformClick()
                            ProssimoTurno()
                        Next
-                       punti += 1
-                       Assert.Equal(punti, Campo(f, "punti"))
+                       Assert.Equal(8, Campo(f, "punti"))
                    Next
                End Sub)
     End Sub

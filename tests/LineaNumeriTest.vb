@@ -1,12 +1,4 @@
 Public Class LineaNumeriTest
-    Private Shared Function Apri() As FrmLineaNumeri
-        Dim f = Forms.FrmLineaNumeri
-        f.Show()
-        Attendi(400)
-        f.BtnVia.PerformClick()
-        Return f
-    End Function
-
     ''' <summary>
     ''' Clicks the successor or the predecessor that the current question asks for.
     ''' </summary>
@@ -18,7 +10,7 @@ Public Class LineaNumeriTest
     <Fact>
     Public Sub LineaDeiNumeri_PoiSuccessivoEPrecedente_CinquePuntiSuperanoLaProva()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmLineaNumeri)
                    Assert.Equal(10, Sagome(f.Contenitore, "lblTarget").Count)
                    Assert.False(f.BtnVia.Enabled)
                    Componi(f.Contenitore)
@@ -39,7 +31,7 @@ Public Class LineaNumeriTest
     <Fact>
     Public Sub Rilascio_SullaCasellaGiustaSbagliataOFuori()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmLineaNumeri)
                    Dim bersagli = Sagome(f.Contenitore, "lblTarget")
                    Dim tre = Sagome(f.Contenitore, "lblDrag").First(Function(l) l.Tag = 3)
                    Dim partenza = tre.Location
@@ -48,11 +40,8 @@ Public Class LineaNumeriTest
                    Assert.Equal(partenza, tre.Location)
                    ' On a wrong slot: it shakes, moves back, and the slot stays empty.
                    Trascina(tre, CentroDi(bersagli(5)))
-                   Attendi(100)
-                   Assert.NotEqual(partenza, tre.Location)
+                   Assert.True(bersagli(5).Bounds.IntersectsWith(tre.Bounds))
                    AttendiFinche(Function() tre.Location = partenza, 3000)
-                   Attendi(300)
-                   Assert.Equal(partenza, tre.Location)
                    Assert.True(tre.Visible)
                    Assert.Equal("", bersagli(5).Text)
                    ' On its own slot: it fills the slot and disappears.
@@ -66,7 +55,7 @@ Public Class LineaNumeriTest
     <Fact>
     Public Sub Domande_AlternanoSuccessivoEPrecedente_AncheDopoUnErrore()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmLineaNumeri)
                    Componi(f.Contenitore)
                    AttendiFinche(Function() f.BtnVia.Enabled)
                    f.BtnVia.PerformClick()

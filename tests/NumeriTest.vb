@@ -3,14 +3,6 @@ Public Class NumeriTest
         Return Campo(f, "arrayPicAmpolla")
     End Function
 
-    Private Shared Function Apri() As FrmNumeri
-        Dim f = Forms.FrmNumeri
-        f.Show()
-        Attendi(400)
-        f.BtnVia.PerformClick()
-        Return f
-    End Function
-
     ''' <summary>
     ''' Answers the current round right: the number of bottles in a counting round, the target
     ''' reached with appear and disappear then OK in the other rounds.
@@ -34,7 +26,7 @@ Public Class NumeriTest
     <Fact>
     Public Sub Conteggi_PoiAppariScompari_DieciPuntiSuperanoLaProva()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmNumeri)
                    Assert.Equal(1, Campo(f, "tipo"))
                    Assert.Equal(Campo(f, "numeroestratto"), Ampolle(f).Count(Function(p) p.Visible))
                    RispondiGiusto(f)
@@ -58,7 +50,7 @@ Public Class NumeriTest
     <Fact>
     Public Sub TipoDiTurno_DipendeDaiPunti()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmNumeri)
                    ImpostaCampo(f, "punti", 4)
                    f.NuovoOggetto()
                    Assert.Equal(1, Campo(f, "tipo"))
@@ -73,7 +65,7 @@ Public Class NumeriTest
     <Fact>
     Public Sub Tastiera_CifraENumPad_SoloNeiConteggiEFuoriDallaPausa()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmNumeri)
                    Dim numero As Integer = Campo(f, "numeroestratto")
                    Evento(f, "OnKeyDown", New KeyEventArgs(Keys.NumPad0 + numero))
                    Assert.Equal(1, Campo(f, "punti"))
@@ -100,7 +92,7 @@ Public Class NumeriTest
     <Fact>
     Public Sub AppariScompari_RestanoTraZeroEDieci()
         Esegui(Sub()
-                   Dim f = Apri()
+                   Dim f = Via(Forms.FrmNumeri)
                    ImpostaCampo(f, "punti", 5)
                    f.NuovoOggetto()
                    For i As Integer = 1 To 11

@@ -12,10 +12,7 @@ Public Class RiordinoTest
     <Fact>
     Public Sub DueEserciziInOrdineOpposto_DieciPuntiSuperanoLaProva()
         Esegui(Sub()
-                   Dim f = Forms.FrmRiordino
-                   f.Show()
-                   Attendi(400)
-                   f.BtnVia.PerformClick()
+                   Dim f = Via(Forms.FrmRiordino)
                    Dim primo = f.LblIndicazione.Text
                    VerificaOrdine(f)
                    Componi(f.Contenitore)

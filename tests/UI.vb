@@ -108,6 +108,16 @@ Public Module UI
     End Sub
 
     ''' <summary>
+    ''' Shows a trial, lets its Load end (the first time it waits 200 ms) and presses VIA.
+    ''' </summary>
+    Public Function Via(Of T As Form)(prova As T) As T
+        prova.Show()
+        Attendi(400)
+        CType(prova.GetType().GetProperty("BtnVia", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(prova), Button).PerformClick()
+        Return prova
+    End Function
+
+    ''' <summary>
     ''' The ten digit buttons BtnNumero0 to BtnNumero9 of a trial form, in digit order.
     ''' </summary>
     Public Function Cifre(frm As Form) As Button()
@@ -125,6 +135,7 @@ Public Module UI
         Evento(lbl, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
         Cursor.Position = lbl.Parent.PointToScreen(puntoNelContenitore)
         Attendi(20)
+        Evento(lbl, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 5, 5, 0))
         Evento(lbl, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
     End Sub
 

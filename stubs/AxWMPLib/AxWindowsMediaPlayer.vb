@@ -70,6 +70,11 @@ Public Class AxWindowsMediaPlayer
         FineVideo.Stop()
     End Sub
 
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then FineVideo.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Public Sub BeginInit() Implements ComponentModel.ISupportInitialize.BeginInit
     End Sub
 
