@@ -37,6 +37,16 @@ Public Class FrmConfronto
                 Me.Location = LayoutManager.LastLocation
             End If
         End If
+        If suoni = True Then
+            DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
+        Else
+            DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
+        End If
+        If aiutolettura = True Then
+            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
+        Else
+            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
+        End If
     End Sub
     Public Sub RegistraControlli()
         ' The functions are evaluated each time they are called, so the clip follows the current
@@ -717,16 +727,6 @@ Public Class FrmConfronto
         Bordo2.Visible = False
         TableLayoutPanel2.Visible = False
         CentraMediaPlayer()
-        If suoni = True Then
-            DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
-        Else
-            DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
-        End If
-        If aiutolettura = True Then
-            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
-        Else
-            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
-        End If
         LblInfo.Text = "PER CONQUISTARE LA POZIONE MICROBUS DEVI RAGGIUNGERE 10 PUNTI. PREMI VIA E SEGUI I COMANDI."
         RegistraControlli()
 

@@ -40,6 +40,17 @@ Public Class FrmLineaNumeri
                 Me.Location = LayoutManager.LastLocation
             End If
         End If
+        If suoni = False Then
+            DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
+        Else
+            DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
+        End If
+
+        If aiutolettura = False Then
+            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
+        Else
+            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
+        End If
     End Sub
     ''' <summary>
     ''' Each provider is called when the help is requested, so it reads the current aiutolettura,
@@ -534,18 +545,6 @@ Public Class FrmLineaNumeri
         TableLayoutPanel2.Visible = False
 
         CentraMediaPlayer()
-
-        If suoni = False Then
-            DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
-        Else
-            DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
-        End If
-
-        If aiutolettura = False Then
-            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
-        Else
-            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
-        End If
 
         LblInfo.Text = "PER CONQUISTARE LA POZIONE FORTUNELLA DEVI ESEGUIRE DUE ESERCIZI. PREMI VIA E SEGUI I COMANDI."
         ' Load runs once per form instance, so each control is registered once.

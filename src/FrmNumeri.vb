@@ -43,6 +43,17 @@ Public Class FrmNumeri
                 Location = LayoutManager.LastLocation
             End If
         End If
+        If suoni = False Then
+            DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
+        Else
+            DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
+        End If
+
+        If aiutolettura = False Then
+            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
+        Else
+            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
+        End If
     End Sub
 
     'Registra i controlli all'Audio Manager che riproducono i file audio a seconda del passaggio del mouse
@@ -524,18 +535,6 @@ Public Class FrmNumeri
         Contenitore.Visible = False
         TableLayoutPanel2.Visible = False
         CentraMediaPlayer()
-
-        If suoni = False Then
-            DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
-        Else
-            DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
-        End If
-
-        If aiutolettura = False Then
-            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
-        Else
-            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
-        End If
 
         LblInfo.Text = "PER CONQUISTARE LA POZIONE CHE RENDE INVISIBILI DEVI RAGGIUNGERE 10 PUNTI."
         ' Registered once, because Load runs once per form instance.

@@ -34,6 +34,18 @@ Public Class FrmRiordino
                 Me.Location = LayoutManager.LastLocation
             End If
         End If
+        ' Menu texts are set from the current flags so they match whatever state the flags already
+        ' hold when the form opens.
+        If suoni = False Then
+            DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
+        Else
+            DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
+        End If
+        If aiutolettura = False Then
+            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
+        Else
+            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
+        End If
     End Sub
 
     Private AM As New AudioManager(500, 1000)
@@ -645,18 +657,6 @@ Public Class FrmRiordino
         Bordo1.Visible = False
         Bordo2.Visible = False
         CentraMediaPlayer()
-        ' Menu texts are set from the current flags so they match whatever state the flags already
-        ' hold when the form opens.
-        If suoni = False Then
-            DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
-        Else
-            DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
-        End If
-        If aiutolettura = False Then
-            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
-        Else
-            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
-        End If
         LblInfo.Text = "PER CONQUISTARE LA POZIONE MUTAFORMA DEVI ESEGUIRE DUE ESERCIZI. PREMI VIA E SEGUI I COMANDI."
         RegistraControlli()
     End Sub

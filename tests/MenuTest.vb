@@ -49,13 +49,18 @@ Public Class MenuTest
                    numeri.DISATTIVASUONIToolStripMenuItem.PerformClick()
                    Assert.False(suoni)
                    Assert.Equal("ATTIVA SUONI", numeri.DISATTIVASUONIToolStripMenuItem.Text)
+                   numeri.BtnAulaPozioni.PerformClick()
+                   Forms.FrmIntro.BtnLineaNumeri.PerformClick()
                    Dim linea = Forms.FrmLineaNumeri
-                   linea.Show()
                    Attendi(400)
                    Assert.Equal("ATTIVA SUONI", linea.DISATTIVASUONIToolStripMenuItem.Text)
                    linea.DISATTIVASUONIToolStripMenuItem.PerformClick()
                    Assert.True(suoni)
                    Assert.Equal("DISATTIVA SUONI", linea.DISATTIVASUONIToolStripMenuItem.Text)
+                   ' The first trial, shown again, shows the text that matches the setting now.
+                   linea.BtnAulaPozioni.PerformClick()
+                   Forms.FrmIntro.BtnNumeri.PerformClick()
+                   Assert.Equal("DISATTIVA SUONI", numeri.DISATTIVASUONIToolStripMenuItem.Text)
                End Sub)
     End Sub
 
