@@ -103,7 +103,7 @@ Public Class AudioManager
         If TypeOf obj Is String Then
             Dim path = CStr(obj)
             If IO.File.Exists(path) Then
-                Return New FileStream(path, FileMode.Open, FileAccess.Read, FileShare.Read)
+                Return New MemoryStream(IO.File.ReadAllBytes(path))
             End If
         End If
 

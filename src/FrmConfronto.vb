@@ -712,12 +712,6 @@ Public Class FrmConfronto
     ''' </summary>
     Private Async Sub Frmconfronto_load(sender As Object, e As EventArgs) Handles MyBase.Load
         WindowState = FormWindowState.Maximized
-        If primoingresso = True Then
-            Await Task.Delay(200)
-            Dim infoStream As System.IO.UnmanagedMemoryStream = My.Resources.info_prova3
-            My.Computer.Audio.Play(infoStream, AudioPlayMode.Background)
-            primoingresso = False
-        End If
         LblPunti.Visible = False
         Contenitore.Visible = False
         PicEsito.Visible = False
@@ -729,6 +723,12 @@ Public Class FrmConfronto
         CentraMediaPlayer()
         LblInfo.Text = "PER CONQUISTARE LA POZIONE MICROBUS DEVI RAGGIUNGERE 10 PUNTI. PREMI VIA E SEGUI I COMANDI."
         RegistraControlli()
+        If primoingresso = True Then
+            Await Task.Delay(200)
+            Dim infoStream As System.IO.UnmanagedMemoryStream = My.Resources.info_prova3
+            My.Computer.Audio.Play(infoStream, AudioPlayMode.Background)
+            primoingresso = False
+        End If
 
     End Sub
 
@@ -759,6 +759,8 @@ Public Class FrmConfronto
                 LblPrimoNumero.Text = "OK!"
                 LblSecondoNumero.Text = "OK!"
                 LblTerzoNumero.Text = "OK!"
+                ' Until NuovoOggetto draws the next round, tipo 0 makes a click on a label no answer.
+                tipo = 0
                 ' In type 1 a right or a wrong answer both switch between asking for the larger
                 ' and the smaller number.
                 If sottotipo = 1 Then
@@ -818,6 +820,7 @@ Public Class FrmConfronto
                 LblPrimoNumero.Text = "NO!"
                 LblSecondoNumero.Text = "NO!"
                 LblTerzoNumero.Text = "NO!"
+                tipo = 0
                 If sottotipo = 1 Then
                     sottotipo = 2
                 Else
@@ -826,6 +829,10 @@ Public Class FrmConfronto
 
             Case 2
 
+                ' As after a right answer, the sign buttons stay disabled until the next round.
+                BtnNumero2.Enabled = False
+                BtnNumero7.Enabled = False
+                BtnNumero4.Enabled = False
                 ' The smaller font makes "NO!" fit in the labels.
                 LblPrimoNumero.Font = New Font("Arial", 45, FontStyle.Bold)
                 LblTerzoNumero.Font = New Font("Arial", 45, FontStyle.Bold)

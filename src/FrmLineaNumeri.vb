@@ -16,6 +16,11 @@ Public Class FrmLineaNumeri
     Dim dragOffset As Point
     Private controllonumero As Integer
     Private drag As Boolean = False
+    ''' <summary>
+    ''' Set by the first answer to a question, so a second click or key press counts for nothing
+    ''' until NuovoOggetto asks the next one; after the fifth point it stays set.
+    ''' </summary>
+    Dim disattiva As Boolean = False
     Private offset, iniLoc As Point
     Private Sub CentraMediaPlayer()
         AxWindowsMediaPlayer1.Left = (ClientSize.Width - AxWindowsMediaPlayer1.Width) \ 2
@@ -178,7 +183,9 @@ Public Class FrmLineaNumeri
                 BtnVia.BackgroundImage = My.Resources.sfondo_puls_aiuto
                 ' This is the scale from the standard 96 DPI. At 144 DPI the factor is 1.5, so 126
                 ' × 148 becomes 189 × 222.
-                Dim deviceDpi As Single = CreateGraphics().DpiX / 96.0F ' 96 è il DPI standard
+                Dim g As Graphics = CreateGraphics()
+                Dim deviceDpi As Single = g.DpiX / 96.0F ' 96 è il DPI standard
+                g.Dispose()
                 TableLayoutPanel2.Visible = True
                 LblNumero.Size = New Size(CInt(126.0F * deviceDpi), CInt(148.0F * deviceDpi))
                 LblNumero1.Size = New Size(CInt(126.0F * deviceDpi), CInt(148.0F * deviceDpi))
@@ -219,7 +226,9 @@ Public Class FrmLineaNumeri
     Private Sub CaricaLabel()
 
         ' Creo 10 LabelTarget (parte superiore)
-        Dim deviceDpi As Single = CreateGraphics().DpiX / 96.0F ' 96 è il DPI standard
+        Dim g As Graphics = CreateGraphics()
+        Dim deviceDpi As Single = g.DpiX / 96.0F ' 96 è il DPI standard
+        g.Dispose()
         Dim labelSize As New Size(CInt(59.0F * deviceDpi), CInt(65.0F * deviceDpi))
         ' There are eleven equal gaps around ten labels. "/" gives a Double that is rounded when
         ' stored, so 780 − 10 × 59 = 190 and 190 / 11 ≈ 17.3 becomes 17.
@@ -311,6 +320,7 @@ Public Class FrmLineaNumeri
     End Sub
 
     Public Sub NuovoOggetto()
+        disattiva = False
         PicEsito.Visible = False
         ' Each call flips tipo, so questions alternate between successor and predecessor. BtnVia
         ' sets tipo to 1, so the first call here asks for a predecessor.
@@ -355,7 +365,7 @@ Public Class FrmLineaNumeri
         LblInfo.Text = ""
         LblInfo.Enabled = False
         LblNumero.Visible = False
-        LblNumero.Visible = False
+        LblNumero1.Visible = False
         Select Case provesuperate
             Case 1
                 LblProvaSuperata.Text = "COMPLIMENTI!" & vbCrLf & "HAI CONQUISTATO LA TUA " & vbCrLf & "PRIMA POZIONE!" & vbCrLf & " TORNA IN AULA " & vbCrLf & " E SCEGLI UN'ALTRA SFIDA. "
@@ -521,14 +531,6 @@ Public Class FrmLineaNumeri
         ' VisibleChanged later replaces this with the saved window state.
         Me.WindowState = FormWindowState.Maximized
 
-        If primoingresso Then
-            ' Everything after this await runs once the delay ends, after the form is already
-            ' shown.
-            Await Task.Delay(200)
-            My.Computer.Audio.Play(My.Resources.info_prova2, AudioPlayMode.Background)
-            primoingresso = False
-        End If
-
         PicEsito.Left = (Contenitore.Width - PicEsito.Width) \ 2
         PicEsito.Top = (Contenitore.Height - PicEsito.Height) \ 2
 
@@ -549,11 +551,19 @@ Public Class FrmLineaNumeri
         LblInfo.Text = "PER CONQUISTARE LA POZIONE FORTUNELLA DEVI ESEGUIRE DUE ESERCIZI. PREMI VIA E SEGUI I COMANDI."
         ' Load runs once per form instance, so each control is registered once.
         RegistraControlli()
+        If primoingresso Then
+            ' The form is set up before this await, so VIA works as soon as the form is shown.
+            Await Task.Delay(200)
+            My.Computer.Audio.Play(My.Resources.info_prova2, AudioPlayMode.Background)
+            primoingresso = False
+        End If
 
     End Sub
     Private Async Function lbl_MouseUp(sender As Object, e As MouseEventArgs) As Task
         drag = False
         Dim lblDrag As Label = DirectCast(sender, Label)
+        ' Kept here, since pressing another label during the awaits below changes iniLoc.
+        Dim partenza As Point = iniLoc
         Dim pos As Point = Contenitore.PointToClient(Cursor.Position)
 
         ' Trova in quale target siamo
@@ -588,10 +598,10 @@ Public Class FrmLineaNumeri
             lblDrag.Visible = False
         Else
             Await Shake(lblDrag, False)  ' Sbagliato => trema e poi torna indietro
-            Await Rimbalzo(lblDrag, iniLoc)
+            Await Rimbalzo(lblDrag, partenza)
             ' The start position is set again after the bounce, so the label always ends exactly
             ' where it began.
-            lblDrag.Location = iniLoc
+            lblDrag.Location = partenza
 
         End If
 
@@ -633,7 +643,7 @@ Public Class FrmLineaNumeri
     Private Async Sub FrmLineaNumeri_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview on the form lets digit keys arrive here even when a button has focus. Before
         ' giocoiniziato the keys are ignored.
-        If giocoiniziato AndAlso ((e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) OrElse (e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9)) Then
+        If giocoiniziato AndAlso Not disattiva AndAlso ((e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) OrElse (e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9)) Then
             Dim tasto As Keys = e.KeyCode
             ' The key name ends in its digit, so the last character gives the value: "D7" and
             ' "NumPad7" both become 7.
@@ -642,6 +652,7 @@ Public Class FrmLineaNumeri
             ' case matches.
             Select Case tipo
                 Case 1
+                    disattiva = True
                     If k = numeroestratto + 1 Then
                         LblNumero1.Text = k.ToString
                         ' The pause leaves the typed answer visible in the "?" cell before it is
@@ -653,6 +664,7 @@ Public Class FrmLineaNumeri
                     End If
 
                 Case 2
+                    disattiva = True
                     If k = numeroestratto - 1 Then
                         LblNumero.Text = k.ToString
                         Await Task.Delay(600)
@@ -668,8 +680,10 @@ Public Class FrmLineaNumeri
     Private Async Sub Pulsanti_Click(sender As Object, e As EventArgs) Handles BtnNumero0.Click, BtnNumero1.Click, BtnNumero2.Click, BtnNumero3.Click, BtnNumero4.Click, BtnNumero5.Click, BtnNumero6.Click, BtnNumero7.Click, BtnNumero8.Click, BtnNumero9.Click
         ' The button's position in this array is its digit, so the order must stay 0 to 9.
         Dim indice As Integer = Array.IndexOf(New Button() {BtnNumero0, BtnNumero1, BtnNumero2, BtnNumero3, BtnNumero4, BtnNumero5, BtnNumero6, BtnNumero7, BtnNumero8, BtnNumero9}, sender)
+        If disattiva Then Exit Sub
         Select Case tipo
             Case 1
+                disattiva = True
                 If indice = numeroestratto + 1 Then
                     LblNumero1.Text = indice.ToString
                     Await Task.Delay(600)
@@ -679,6 +693,7 @@ Public Class FrmLineaNumeri
                 End If
 
             Case 2
+                disattiva = True
                 If indice = numeroestratto - 1 Then
                     LblNumero.Text = indice.ToString
                     Await Task.Delay(600)

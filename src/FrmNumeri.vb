@@ -510,13 +510,6 @@ Public Class FrmNumeri
 
     Private Async Sub FrmNumeri_load(sender As Object, e As EventArgs) Handles Me.Load
         WindowState = FormWindowState.Maximized
-        ' Load runs once per instance, so the introduction audio plays once even if the form is
-        ' hidden and shown again.
-        If primoingresso Then
-            Await Task.Delay(200)
-            My.Computer.Audio.Play(My.Resources.info_prova1, AudioPlayMode.Background)
-            primoingresso = False
-        End If
 
         ' Centres the bottle area and the result picture inside Contenitore, using the sizes they
         ' have at load time.
@@ -539,6 +532,13 @@ Public Class FrmNumeri
         LblInfo.Text = "PER CONQUISTARE LA POZIONE CHE RENDE INVISIBILI DEVI RAGGIUNGERE 10 PUNTI."
         ' Registered once, because Load runs once per form instance.
         RegistraControlli()
+        ' Load runs once per instance, so the introduction audio plays once even if the form is
+        ' hidden and shown again.
+        If primoingresso Then
+            Await Task.Delay(200)
+            My.Computer.Audio.Play(My.Resources.info_prova1, AudioPlayMode.Background)
+            primoingresso = False
+        End If
 
 
     End Sub

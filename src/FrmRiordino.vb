@@ -240,7 +240,9 @@ Public Class FrmRiordino
         Dim pt As Point
         ' Scales the label size with the screen DPI. For example, 144 DPI gives 1.5, which makes
         ' the labels 120 x 143.
-        Dim scale As Single = Me.CreateGraphics().DpiX / 96.0F
+        Dim g As Graphics = Me.CreateGraphics()
+        Dim scale As Single = g.DpiX / 96.0F
+        g.Dispose()
         Dim labelSize As New Size(CInt(80 * scale), CInt(95 * scale))
 
         ' This gives equal gaps around nLabel slots. For a width of 780 at scale 1 with 5 labels,
@@ -385,6 +387,8 @@ Public Class FrmRiordino
         drag = False
 
         Dim lbl1 As Label = CType(sender, Label) ' trascinato
+        ' Kept here, since pressing another label during the awaits below changes iniLoc.
+        Dim partenza As Point = iniLoc
         Dim target As Label = Nothing
 
         ' ---------- Ricerca del bersaglio ----------
@@ -421,8 +425,8 @@ Public Class FrmRiordino
             lbl1.Visible = False
         Else
             Await Shake(lbl1, False)
-            Await Rimbalzo(lbl1, iniLoc)
-            lbl1.Location = iniLoc
+            Await Rimbalzo(lbl1, partenza)
+            lbl1.Location = partenza
         End If
 
         ' Leaves unless every draggable label is hidden. A label is hidden only after a correct
@@ -642,14 +646,6 @@ Public Class FrmRiordino
 
     Private Async Sub FrmRiordino_load(sender As Object, e As EventArgs) Handles MyBase.Load
         WindowState = FormWindowState.Maximized
-        ' Load runs once per form instance, so the spoken introduction plays only on the first
-        ' opening.
-        If primoingresso Then
-            ' Piccolo ritardo per assicurarsi che tutto sia inizializzato
-            Await Task.Delay(200)
-            My.Computer.Audio.Play(My.Resources.info_prova4, AudioPlayMode.Background)
-            primoingresso = False
-        End If
         Contenitore.Visible = False
         LblIndicazione.Visible = False
         BtnAulaPozioni.Visible = True
@@ -659,5 +655,13 @@ Public Class FrmRiordino
         CentraMediaPlayer()
         LblInfo.Text = "PER CONQUISTARE LA POZIONE MUTAFORMA DEVI ESEGUIRE DUE ESERCIZI. PREMI VIA E SEGUI I COMANDI."
         RegistraControlli()
+        ' Load runs once per form instance, so the spoken introduction plays only on the first
+        ' opening.
+        If primoingresso Then
+            ' Piccolo ritardo per assicurarsi che tutto sia inizializzato
+            Await Task.Delay(200)
+            My.Computer.Audio.Play(My.Resources.info_prova4, AudioPlayMode.Background)
+            primoingresso = False
+        End If
     End Sub
 End Class

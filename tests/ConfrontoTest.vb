@@ -94,10 +94,11 @@ Public Class ConfrontoTest
                    Dim casi = {(5, 3, f.BtnNumero2, ">"), (3, 5, f.BtnNumero7, "<"), (4, 4, f.BtnNumero4, "=")}
                    For i As Integer = 0 To casi.Length - 1
                        Dim caso = casi(i)
-                       ' A wrong sign first: no point.
+                       ' A wrong sign first: no point, nor for the right sign clicked during the pause.
                        ImpostaCampo(f, "primonumero", caso.Item1)
                        ImpostaCampo(f, "terzonumero", caso.Item2)
                        casi((i + 1) Mod 3).Item3.PerformClick()
+                       caso.Item3.PerformClick()
                        Assert.Equal(3 + i, Campo(f, "punti"))
                        ProssimoTurno()
                        ImpostaCampo(f, "primonumero", caso.Item1)

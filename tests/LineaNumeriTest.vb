@@ -60,9 +60,12 @@ Public Class LineaNumeriTest
                    AttendiFinche(Function() f.BtnVia.Enabled)
                    f.BtnVia.PerformClick()
                    Dim numero As Integer = Campo(f, "numeroestratto")
+                   ' The same answer twice, by key and by button, counts once.
                    Evento(f, "OnKeyDown", New KeyEventArgs(Keys.D0 + numero + 1))
-                   AttendiFinche(Function() Campo(f, "punti") = 1)
-                   AttendiFinche(Function() Campo(f, "tipo") = 2)
+                   Cifre(f)(numero + 1).PerformClick()
+                   Attendi(2300)
+                   Assert.Equal(1, Campo(f, "punti"))
+                   Assert.Equal(2, Campo(f, "tipo"))
                    Assert.Equal("?", f.LblNumero.Text)
                    Assert.StartsWith("CLICCA SUL PRECEDENTE", f.LblInfo.Text)
                    ' The predecessor is 0 to 8, so 9 is always wrong.

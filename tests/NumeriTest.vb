@@ -48,6 +48,20 @@ Public Class NumeriTest
     End Sub
 
     <Fact>
+    Public Sub Via_PremutoAppenaApertaLaProva_IniziaIlConteggio()
+        Esegui(Sub()
+                   Dim f = Forms.FrmNumeri
+                   f.Show()
+                   ' Pressed before the first opening's 200 ms wait for the introduction ends.
+                   f.BtnVia.PerformClick()
+                   Attendi(400)
+                   Assert.True(f.Contenitore.Visible)
+                   Assert.True(f.TableLayoutPanel2.Visible)
+                   Assert.Equal(Campo(f, "numeroestratto"), Ampolle(f).Count(Function(p) p.Visible))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TipoDiTurno_DipendeDaiPunti()
         Esegui(Sub()
                    Dim f = Via(Forms.FrmNumeri)
