@@ -30,7 +30,7 @@ Public Class FrmConfronto
     Private iniLoc As Point
     Private Sub Form_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         Me.WindowState = LayoutManager.LastState
-        If LayoutManager.LastState = FormWindowState.Normal AndAlso LayoutManager.LastState = FormWindowState.Normal Then
+        If LayoutManager.LastState = FormWindowState.Normal Then
             Me.Size = LayoutManager.LastSize
             If LayoutManager.HasLocation Then
                 Me.StartPosition = FormStartPosition.Manual
@@ -133,7 +133,6 @@ Public Class FrmConfronto
 
 
             PanelButton.Visible = True
-            Contenitore.Visible = True
             BtnVia.BackgroundImage = My.Resources.sfondo_puls_via_disatt
             BtnVia.Cursor = Cursors.Default
             BtnVia.Enabled = False
@@ -220,7 +219,7 @@ Public Class FrmConfronto
         Else
             LblPrimoNumero.Cursor = Cursors.Default
             LblSecondoNumero.Cursor = Cursors.Default
-            LblSecondoNumero.Cursor = Cursors.Default
+            LblTerzoNumero.Cursor = Cursors.Default
             tipo = 3
 
         End If
@@ -622,7 +621,6 @@ Public Class FrmConfronto
         If aiutolettura = True Then
             aiutolettura = False
             LblInfo.Cursor = Cursors.Default
-            LblProvaSuperata.Cursor = Cursors.Hand
             AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
             LblProvaSuperata.Cursor = Cursors.Default
         Else

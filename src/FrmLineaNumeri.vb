@@ -35,8 +35,7 @@ Public Class FrmLineaNumeri
         Me.WindowState = LayoutManager.LastState
 
         ' Ripristina dimensioni/location solo se non MINIMIZED o MAXIMIZED
-        If LayoutManager.LastState = FormWindowState.Normal _
-            AndAlso LayoutManager.LastState = FormWindowState.Normal Then
+        If LayoutManager.LastState = FormWindowState.Normal Then
             Me.Size = LayoutManager.LastSize
             If LayoutManager.HasLocation Then
                 ' Location is applied at show time only when StartPosition is Manual. The designer
@@ -164,7 +163,6 @@ Public Class FrmLineaNumeri
             Contenitore.Visible = True
             LblInfo.Text = "COMPONI LA LINEA DEI NUMERI TRASCINANDO I NUMERI AL POSTO GIUSTO."
             PanelButton.Visible = True
-            Contenitore.Visible = True
             BtnVia.BackgroundImage = My.Resources.sfondo_puls_via_disatt
             BtnVia.Cursor = Cursors.Default
             BtnVia.Enabled = False
@@ -191,7 +189,6 @@ Public Class FrmLineaNumeri
                 LblNumero1.Size = New Size(CInt(126.0F * deviceDpi), CInt(148.0F * deviceDpi))
                 LblNumero.ForeColor = Color.Black
                 LblNumero1.ForeColor = Color.Red
-                LblNumero.Text = numeroestratto.ToString
                 LblNumero1.Text = "?"
                 LblNumero.Visible = True
                 LblNumero1.Visible = True
@@ -287,7 +284,6 @@ Public Class FrmLineaNumeri
                 .Font = fontLabel
                 .Name = "lblDrag"
                 .Cursor = Cursors.Hand
-                .TextAlign = ContentAlignment.MiddleCenter
             End With
             AddHandler lblDrag.MouseDown, AddressOf lbl_MouseDown
             AddHandler lblDrag.MouseMove, AddressOf lbl_MouseMove
@@ -442,7 +438,6 @@ Public Class FrmLineaNumeri
             LblIndicazione.Cursor = Cursors.Default
             LblInfo.Cursor = Cursors.Default
 
-            LblProvaSuperata.Cursor = Cursors.Hand
             AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
             LblProvaSuperata.Cursor = Cursors.Default
 
@@ -732,8 +727,6 @@ Public Class FrmLineaNumeri
         PicEsito.Visible = True
         If suoni = True Then PlayFailureSound()
 
-        For i As Integer = 0 To 9
-        Next
         Await Task.Delay(1500)
         ' A wrong answer also moves to a new question and flips tipo. The same question is never
         ' asked again.

@@ -36,7 +36,7 @@ Public Class FrmNumeri
     Private Sub Form_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         ' This also runs when the form is hidden, not only when it is shown.
         WindowState = LayoutManager.LastState
-        If LayoutManager.LastState = FormWindowState.Normal AndAlso LayoutManager.LastState = FormWindowState.Normal Then
+        If LayoutManager.LastState = FormWindowState.Normal Then
             Size = LayoutManager.LastSize
             If LayoutManager.HasLocation Then
                 StartPosition = FormStartPosition.Manual
@@ -173,8 +173,6 @@ Public Class FrmNumeri
             Bordo2.Visible = True
             BackgroundImage = My.Resources.oriental
             BackgroundImageLayout = ImageLayout.Tile
-            giocoiniziato = True
-            PanelButton.Visible = True
             BtnVia.Enabled = False
             NuovoOggetto()
         End If
@@ -248,7 +246,6 @@ Public Class FrmNumeri
                     ampollevisibili = sorteggio.Next(0, 11)
                 Loop Until ampollevisibili <> numeroestratto
                 LblNumeroDato.Font = New Font("Arial", 36, FontStyle.Bold)
-                TableLayoutPanel2.SetColumn(LblNumeroDato, 4)
                 LblNumeroDato.Text = numeroestratto.ToString
                 LblNumeroDato.Visible = True
                 ' Moves LblNumeroDato into the button row, in columns 4 and 5, so the target

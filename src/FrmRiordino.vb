@@ -24,7 +24,7 @@ Public Class FrmRiordino
         Me.WindowState = LayoutManager.LastState
 
         ' 2. Se la finestra è NORMALE → ripristina anche dimensione e posizione
-        If LayoutManager.LastState = FormWindowState.Normal AndAlso LayoutManager.LastState = FormWindowState.Normal Then
+        If LayoutManager.LastState = FormWindowState.Normal Then
             Me.Size = LayoutManager.LastSize
 
             ' Location is applied only once one has been saved. Otherwise the designer's centered
@@ -328,7 +328,6 @@ Public Class FrmRiordino
                 .Font = fontLbl
                 .Name = "lblDrag"
                 .Cursor = Cursors.Hand
-                .TextAlign = ContentAlignment.MiddleCenter
             End With
             AddHandler lbl.MouseDown, AddressOf lbl_MouseDown
             AddHandler lbl.MouseMove, AddressOf lbl_MouseMove
@@ -550,7 +549,6 @@ Public Class FrmRiordino
             PanelButton.Visible = True
             Bordo1.Visible = True
             Bordo2.Visible = True
-            PanelButton.Visible = True
             Contenitore.Visible = True
             Contenitore.BackgroundImage = Nothing
             LblProvaSuperata.Left = (Me.ClientSize.Width - LblProvaSuperata.Width) / 2
@@ -572,7 +570,6 @@ Public Class FrmRiordino
             aiutolettura = False
             LblIndicazione.Cursor = Cursors.Default
             LblInfo.Cursor = Cursors.Default
-            LblProvaSuperata.Cursor = Cursors.Hand
             AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
             LblProvaSuperata.Cursor = Cursors.Default
         Else
