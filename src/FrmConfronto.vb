@@ -109,15 +109,15 @@ Public Class FrmConfronto
     Private Sub BtnVia_Click(sender As Object, e As EventArgs) Handles BtnVia.Click
         ' The scale is the current size divided by the designer size. For example, a width of 1170
         ' gives 1.5, so 190 becomes 285.
-        Dim ScalaLarghezza_contenitore As Double = CDbl(Contenitore.Width) / CDbl(initSize_contenitore.Width)
-        Dim ScalaAltezza_contenitore As Double = CDbl(Contenitore.Height) / CDbl(initSize_contenitore.Height)
+        Dim ScalaLarghezza_contenitore As Double = Contenitore.Width / initSize_contenitore.Width
+        Dim ScalaAltezza_contenitore As Double = Contenitore.Height / initSize_contenitore.Height
 
         ' Once the first type 2 round sets aiuto, BtnVia stops starting the game and works only
         ' through MouseDown and MouseUp.
         If aiuto = False Then
             LblPrimoNumero.Size = New Size(190 * ScalaLarghezza_contenitore, 100 * ScalaAltezza_contenitore)
-            LblSecondoNumero.Size = New Point(190 * ScalaLarghezza_contenitore, 100 * ScalaAltezza_contenitore)
-            LblTerzoNumero.Size = New Point(190 * ScalaLarghezza_contenitore, 100 * ScalaAltezza_contenitore)
+            LblSecondoNumero.Size = New Size(190 * ScalaLarghezza_contenitore, 100 * ScalaAltezza_contenitore)
+            LblTerzoNumero.Size = New Size(190 * ScalaLarghezza_contenitore, 100 * ScalaAltezza_contenitore)
 
             PicEsito.Visible = False
             Contenitore.BackgroundImage = My.Resources.sfondofolletti
@@ -183,8 +183,8 @@ Public Class FrmConfronto
 
     Sub NuovoOggetto()
 
-        Dim ScalaLarghezza_contenitore As Double = CDbl(Contenitore.Width) / CDbl(initSize_contenitore.Width)
-        Dim ScalaAltezza_contenitore As Double = CDbl(Contenitore.Height) / CDbl(initSize_contenitore.Height)
+        Dim ScalaLarghezza_contenitore As Double = Contenitore.Width / initSize_contenitore.Width
+        Dim ScalaAltezza_contenitore As Double = Contenitore.Height / initSize_contenitore.Height
 
         PicEsito.Visible = False
         ' Points decide the round type. Points 0 to 2 give type 1 (three right answers), 3 to 6
@@ -200,8 +200,8 @@ Public Class FrmConfronto
             LblTerzoNumero.Location = New Point(527 * ScalaLarghezza_contenitore, 110 * ScalaAltezza_contenitore)
 
             LblPrimoNumero.Size = New Size(140 * ScalaLarghezza_contenitore, 100 * ScalaAltezza_contenitore)
-            LblSecondoNumero.Size = New Point(160 * ScalaLarghezza_contenitore, 120 * ScalaAltezza_contenitore)
-            LblTerzoNumero.Size = New Point(140 * ScalaLarghezza_contenitore, 100 * ScalaAltezza_contenitore)
+            LblSecondoNumero.Size = New Size(160 * ScalaLarghezza_contenitore, 120 * ScalaAltezza_contenitore)
+            LblTerzoNumero.Size = New Size(140 * ScalaLarghezza_contenitore, 100 * ScalaAltezza_contenitore)
 
             LblPrimoNumero.Font = New Font("Arial", 55, FontStyle.Bold)
             LblSecondoNumero.Font = New Font("Arial", 65, FontStyle.Bold)
@@ -558,7 +558,6 @@ Public Class FrmConfronto
         ' below.
         File.WriteAllBytes(tempPath, videoBytes)
         Try
-            Dim videoPath As String = tempPath
             AxWindowsMediaPlayer1.uiMode = "none"
             AxWindowsMediaPlayer1.settings.volume = 80         ' Valore tra 0 (mute) e 100 (volume massimo)
             AxWindowsMediaPlayer1.settings.mute = False        ' Imposta il muto (True) o disattivalo (False)
@@ -723,8 +722,7 @@ Public Class FrmConfronto
         RegistraControlli()
         If primoingresso = True Then
             Await Task.Delay(200)
-            Dim infoStream As System.IO.UnmanagedMemoryStream = My.Resources.info_prova3
-            My.Computer.Audio.Play(infoStream, AudioPlayMode.Background)
+            My.Computer.Audio.Play(My.Resources.info_prova3, AudioPlayMode.Background)
             primoingresso = False
         End If
 
@@ -745,8 +743,8 @@ Public Class FrmConfronto
             Provasuperata()
             Exit Sub
         End If
-        Dim ScalaLarghezza_contenitore As Double = CDbl(Contenitore.Width) / CDbl(initSize_contenitore.Width)
-        Dim ScalaAltezza_contenitore As Double = CDbl(Contenitore.Height) / CDbl(initSize_contenitore.Height)
+        Dim ScalaLarghezza_contenitore As Double = Contenitore.Width / initSize_contenitore.Width
+        Dim ScalaAltezza_contenitore As Double = Contenitore.Height / initSize_contenitore.Height
         ' This matches the designer location of PicEsito, scaled to the current size of
         ' Contenitore.
         PicEsito.Location = New Point(328 * ScalaLarghezza_contenitore, 149 * ScalaAltezza_contenitore)
@@ -809,8 +807,8 @@ Public Class FrmConfronto
         LblPunti.Text = $"PUNTI: {punti}"
         LblPunti.Visible = True
 
-        Dim ScalaLarghezza_contenitore As Double = CDbl(Contenitore.Width) / CDbl(initSize_contenitore.Width)
-        Dim ScalaAltezza_contenitore As Double = CDbl(Contenitore.Height) / CDbl(initSize_contenitore.Height)
+        Dim ScalaLarghezza_contenitore As Double = Contenitore.Width / initSize_contenitore.Width
+        Dim ScalaAltezza_contenitore As Double = Contenitore.Height / initSize_contenitore.Height
         PicEsito.Location = New Point(328 * ScalaLarghezza_contenitore, 149 * ScalaAltezza_contenitore)
         Select Case tipo
 

@@ -239,7 +239,6 @@ Public Class FrmLineaNumeri
         Dim isPositionFree As Func(Of Rectangle, Boolean) = Function(rct As Rectangle)
                                                                 For Each ctrl As Control In Contenitore.Controls
                                                                     If TypeOf ctrl Is Label AndAlso ctrl.Name = "lblDrag" Then
-                                                                        Dim lbl1 As Label = CType(ctrl, Label)
                                                                         If ctrl.Bounds.IntersectsWith(rct) Then
                                                                             Return False
                                                                         End If
@@ -639,10 +638,9 @@ Public Class FrmLineaNumeri
         ' KeyPreview on the form lets digit keys arrive here even when a button has focus. Before
         ' giocoiniziato the keys are ignored.
         If giocoiniziato AndAlso Not disattiva AndAlso ((e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) OrElse (e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9)) Then
-            Dim tasto As Keys = e.KeyCode
             ' The key name ends in its digit, so the last character gives the value: "D7" and
             ' "NumPad7" both become 7.
-            Dim k As Integer = Convert.ToInt32(Char.GetNumericValue(tasto.ToString.Last))
+            Dim k As Integer = Convert.ToInt32(Char.GetNumericValue(e.KeyCode.ToString.Last))
             ' Between the end of the drag phase and the second BtnVia click tipo is still 0, so no
             ' case matches.
             Select Case tipo

@@ -367,12 +367,10 @@ Public Class FrmNumeri
 
         Try
             ' Riproduce il video dal file temporaneo
-            Dim videoPath As String = tempPath
-
             AxWindowsMediaPlayer1.uiMode = "none"
             AxWindowsMediaPlayer1.settings.volume = 80
             AxWindowsMediaPlayer1.settings.mute = False
-            AxWindowsMediaPlayer1.URL = videoPath
+            AxWindowsMediaPlayer1.URL = tempPath
             AxWindowsMediaPlayer1.Ctlcontrols.play()
             AxWindowsMediaPlayer1.stretchToFit = True
             AxWindowsMediaPlayer1.Visible = True

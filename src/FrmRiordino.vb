@@ -257,10 +257,8 @@ Public Class FrmRiordino
         Dim Libero = Function(rct As Rectangle) As Boolean
                          For Each ctrl As Control In Contenitore.Controls
                              If TypeOf ctrl Is Label AndAlso ctrl.Name = "lblDrag" Then
-                                 Dim lbl As Label = CType(ctrl, Label)
                                  ' Usiamo i Bounds del controllo
-                                 Dim labelRect As Rectangle = ctrl.Bounds
-                                 If labelRect.IntersectsWith(rct) Then Return False
+                                 If ctrl.Bounds.IntersectsWith(rct) Then Return False
                              End If
                          Next
                          Return True
@@ -430,8 +428,8 @@ Public Class FrmRiordino
 
         ' Leaves unless every draggable label is hidden. A label is hidden only after a correct
         ' drop, so reaching the next line means the exercise is complete.
-        For Each ctrl As Object In Contenitore.Controls
-            If TypeOf ctrl Is Label AndAlso CType(ctrl, Label).Name = "lblDrag" AndAlso ctrl.Visible Then
+        For Each ctrl As Control In Contenitore.Controls
+            If TypeOf ctrl Is Label AndAlso ctrl.Name = "lblDrag" AndAlso ctrl.Visible Then
                 Exit Function
             End If
         Next
@@ -509,7 +507,6 @@ Public Class FrmRiordino
         System.IO.File.WriteAllBytes(tempPath, vidBytes)
 
         Try
-            Dim filepath As String = tempPath
             Me.AxWindowsMediaPlayer1.uiMode = "none"
             Me.AxWindowsMediaPlayer1.settings.volume = 80   ' riduci se il canale audio trema
             Me.AxWindowsMediaPlayer1.settings.mute = False
