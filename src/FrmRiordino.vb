@@ -1,11 +1,6 @@
-Imports System.Drawing.Text
 Imports System.IO
-Imports System.Threading
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement.ToolBar
 
 Public Class FrmRiordino
-    Inherits System.Windows.Forms.Form
-
     Private Sub CentraMediaPlayer()
         Me.AxWindowsMediaPlayer1.Left = (Me.ClientSize.Width - Me.AxWindowsMediaPlayer1.Width) \ 2
         Me.AxWindowsMediaPlayer1.Top = (Me.ClientSize.Height - Me.AxWindowsMediaPlayer1.Height) \ 2
