@@ -691,7 +691,7 @@ Public Class FrmConfronto
         Hide()
 
     End Sub
-    Private Sub BtnAulaPozioni_Click_1(sender As Object, e As EventArgs) Handles BtnAulaPozioni.Click
+    Private Sub BtnAulaPozioni_Click(sender As Object, e As EventArgs) Handles BtnAulaPozioni.Click
         LayoutManager.Salva(Me)
         My.Computer.Audio.Stop()
         FrmIntro.Show()

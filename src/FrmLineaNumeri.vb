@@ -182,11 +182,11 @@ Public Class FrmLineaNumeri
                 ' This is the scale from the standard 96 DPI. At 144 DPI the factor is 1.5, so 126
                 ' × 148 becomes 189 × 222.
                 Dim g As Graphics = CreateGraphics()
-                Dim deviceDpi As Single = g.DpiX / 96.0F ' 96 è il DPI standard
+                Dim scale As Single = g.DpiX / 96.0F ' 96 è il DPI standard
                 g.Dispose()
                 TableLayoutPanel2.Visible = True
-                LblNumero.Size = New Size(CInt(126.0F * deviceDpi), CInt(148.0F * deviceDpi))
-                LblNumero1.Size = New Size(CInt(126.0F * deviceDpi), CInt(148.0F * deviceDpi))
+                LblNumero.Size = New Size(CInt(126.0F * scale), CInt(148.0F * scale))
+                LblNumero1.Size = New Size(CInt(126.0F * scale), CInt(148.0F * scale))
                 LblNumero.ForeColor = Color.Black
                 LblNumero1.ForeColor = Color.Red
                 LblNumero1.Text = "?"
@@ -224,9 +224,9 @@ Public Class FrmLineaNumeri
 
         ' Creo 10 LabelTarget (parte superiore)
         Dim g As Graphics = CreateGraphics()
-        Dim deviceDpi As Single = g.DpiX / 96.0F ' 96 è il DPI standard
+        Dim scale As Single = g.DpiX / 96.0F ' 96 è il DPI standard
         g.Dispose()
-        Dim labelSize As New Size(CInt(59.0F * deviceDpi), CInt(65.0F * deviceDpi))
+        Dim labelSize As New Size(CInt(59.0F * scale), CInt(65.0F * scale))
         ' There are eleven equal gaps around ten labels. "/" gives a Double that is rounded when
         ' stored, so 780 − 10 × 59 = 190 and 190 / 11 ≈ 17.3 becomes 17.
         Dim margin As Integer = (Contenitore.Width - (labelSize.Width * 10)) / 11
@@ -629,7 +629,7 @@ Public Class FrmLineaNumeri
         ' This hides every child of the container, including the slots. Later steps make only the
         ' controls they need visible again.
         For Each ctrl As Control In Contenitore.Controls
-            ctrl.visible = False
+            ctrl.Visible = False
 
         Next
     End Function

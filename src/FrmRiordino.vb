@@ -378,20 +378,20 @@ Public Class FrmRiordino
         ' ---------- Fine trascinamento ----------
         drag = False
 
-        Dim lbl1 As Label = CType(sender, Label) ' trascinato
+        Dim lblDrag As Label = CType(sender, Label) ' trascinato
         ' Kept here, since pressing another label during the awaits below changes iniLoc.
         Dim partenza As Point = iniLoc
         Dim target As Label = Nothing
 
         ' ---------- Ricerca del bersaglio ----------
-        Dim formPoint As Point = Contenitore.PointToClient(Cursor.Position)
+        Dim pos As Point = Contenitore.PointToClient(Cursor.Position)
 
         ' A drop counts only if the pointer itself, not just part of the label, is inside a slot.
         For Each ctrl As Control In Contenitore.Controls
             If TypeOf ctrl Is Label AndAlso ctrl.Name = "lblTarget" Then
                 Dim t As Label = CType(ctrl, Label)
                 Dim r As Rectangle = t.Bounds
-                If r.Contains(formPoint) Then
+                If r.Contains(pos) Then
                     target = t
                     Exit For
                 End If
@@ -400,25 +400,25 @@ Public Class FrmRiordino
 
         ' ---------- Nessun bersaglio: ritorna allo start ----------
         If target Is Nothing Then
-            lbl1.Location = iniLoc
+            lblDrag.Location = iniLoc
             Return
         End If
 
         ' ---------- Bersaglio corretto ----------
-        If target.Tag = lbl1.Tag Then
+        If target.Tag = lblDrag.Tag Then
             ' Effetto shake
-            Await Shake(lbl1, True)
+            Await Shake(lblDrag, True)
 
             ' Copia lo stile
-            target.BackColor = lbl1.BackColor
-            target.ForeColor = lbl1.ForeColor
-            target.Font = lbl1.Font
-            target.Text = lbl1.Text
-            lbl1.Visible = False
+            target.BackColor = lblDrag.BackColor
+            target.ForeColor = lblDrag.ForeColor
+            target.Font = lblDrag.Font
+            target.Text = lblDrag.Text
+            lblDrag.Visible = False
         Else
-            Await Shake(lbl1, False)
-            Await Rimbalzo(lbl1, partenza)
-            lbl1.Location = partenza
+            Await Shake(lblDrag, False)
+            Await Rimbalzo(lblDrag, partenza)
+            lblDrag.Location = partenza
         End If
 
         ' Leaves unless every draggable label is hidden. A label is hidden only after a correct
