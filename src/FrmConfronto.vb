@@ -704,8 +704,8 @@ Public Class FrmConfronto
 
     End Sub
     ''' <summary>
-    ''' The spoken introduction plays only on the first entry. Later loads skip the delay and the
-    ''' sound.
+    ''' Load runs once, as the form is hidden and never closed, so the spoken introduction plays
+    ''' only on the first entry.
     ''' </summary>
     Private Async Sub Frmconfronto_load(sender As Object, e As EventArgs) Handles MyBase.Load
         WindowState = FormWindowState.Maximized

@@ -58,7 +58,7 @@ Public Class FrmLineaNumeri
     End Sub
     ''' <summary>
     ''' Each provider is called when the help is requested, so it reads the current aiutolettura,
-    ''' tipo and provesuperate values. Nothing gives a sound.
+    ''' tipo and provesuperate values. Nothing gives no sound.
     ''' </summary>
     Public Sub RegistraControlli()
         ' Etichetta/Pannello Info
@@ -100,7 +100,7 @@ Public Class FrmLineaNumeri
         AM.Register(LblIndicazione, Function()
                                         If aiutolettura = False Then Return Nothing
                                         Return My.Resources.secondo_esercizio
-                                    End Function, False, True) ' True => ripeti Shake finché il puntatore non esce
+                                    End Function, False, True)
 
         AM.Register(LblProvaSuperata, Function()
                                           If aiutolettura = False Then Return Nothing

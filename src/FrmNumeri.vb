@@ -184,7 +184,7 @@ Public Class FrmNumeri
         PicEsito.Visible = False
 
         ' Points 0 to 4 give counting rounds and points 5 to 9 give appear/disappear rounds. For
-        ' example, the sixth correct answer (punti = 5) starts the first appear/disappear round.
+        ' example, the fifth correct answer (punti = 5) starts the first appear/disappear round.
         If punti < 5 Then
             tipo = 1
         Else
@@ -396,8 +396,7 @@ Public Class FrmNumeri
 
     ' Evento per gestire il cambiamento di stato del video
     Private Sub AxWindowsMediaPlayer1_PlayStateChange(sender As Object, e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles AxWindowsMediaPlayer1.PlayStateChange
-        ' State 8 is the player's media-ended state. Whether the video finishes or fails to start,
-        ' the same end screen is reached.
+        ' State 8 is the player's media-ended state: the end screen comes once the video is over.
         If e.newState = 8 Then
             'Ho messo uno sleep del timer perchè a volte, velocemente, appariva una schermata nera
             System.Threading.Thread.Sleep(1000)
@@ -443,7 +442,7 @@ Public Class FrmNumeri
     End Sub
 
     ''' <summary>
-    ''' Application.Exit closes every form, which also leaves the hidden ones.
+    ''' Application.Exit closes every form, the hidden ones too.
     ''' </summary>
     Private Sub EsciToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ESCIToolStripMenuItem.Click
         ' Mostra un MessageBox con Yes e No

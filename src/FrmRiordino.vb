@@ -234,7 +234,7 @@ Public Class FrmRiordino
     Private Sub CaricaLabel(progressivo As Boolean, Optional nLabel As Integer = 5)
         Dim pt As Point
         ' Scales the label size with the screen DPI. For example, 144 DPI gives 1.5, which makes
-        ' the labels 120 x 143.
+        ' the labels 120 x 142.
         Dim g As Graphics = Me.CreateGraphics()
         Dim scale As Single = g.DpiX / 96.0F
         g.Dispose()
