@@ -349,13 +349,13 @@ Public Class FrmNumeri
         LblInfo.Text = ""
         LblInfo.Enabled = False
         Select Case provesuperate
-            Case = 1
+            Case 1
                 LblProvaSuperata.Text = "COMPLIMENTI!" & vbCrLf & "HAI CONQUISTATO LA TUA " & vbCrLf & "PRIMA POZIONE!" & vbCrLf & " TORNA IN AULA " & vbCrLf & " E SCEGLI UN'ALTRA SFIDA. "
-            Case = 2
+            Case 2
                 LblProvaSuperata.Text = "COMPLIMENTI! " & vbCrLf & "HAI CONQUISTATO LA TUA" & vbCrLf & " SECONDA POZIONE! " & vbCrLf & " TORNA IN AULA " & vbCrLf & " E SCEGLI UN'ALTRA SFIDA. "
-            Case = 3
+            Case 3
                 LblProvaSuperata.Text = "COMPLIMENTI! " & vbCrLf & "HAI CONQUISTATO LA TUA " & vbCrLf & "TERZA POZIONE!" & vbCrLf & " TORNA IN AULA " & vbCrLf & " E SCEGLI UN'ALTRA SFIDA. "
-            Case = 4
+            Case 4
                 LblProvaSuperata.Text = "COMPLIMENTI! " & vbCrLf & "HAI CONQUISTATO " & vbCrLf & "L'ULTIMA POZIONE! " & vbCrLf & " TORNA IN AULA. " & vbCrLf & " TI ATTENDE UNA SORPRESA!. "
         End Select
 
