@@ -58,7 +58,7 @@ Public Class FrmLineaNumeri
     End Sub
     ''' <summary>
     ''' Each provider is called when the help is requested, so it reads the current aiutolettura,
-    ''' tipo and provesuperate values. Nothing gives no sound.
+    ''' tipo and provesuperate values. Returning Nothing means no sound.
     ''' </summary>
     Public Sub RegistraControlli()
         ' Etichetta/Pannello Info
